@@ -120,7 +120,7 @@ Public Class frmMain
         strSDay1 = txtSDay1.Value.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
         strSDay2 = txtSDay2.Value.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
 
-        strSQL1 = "SELECT DISTINCT tbl_ptnum.ptnum, tbl_ptinf.kananame, tbl_ptinf.name, tbl_ptinf.sex, tbl_ptinf.birthday, tbl_pthkninf.hknjanum, tbl_syunou_main.*, " & _
+        strSQL1 = "SELECT DISTINCT tbl_ptnum.ptnum, tbl_ptinf.kananame, tbl_ptinf.name, tbl_ptinf.sex, tbl_ptinf.birthday, tbl_pthkninf.hknjanum, tbl_syunou_main.*, skymoney-nyukin_total AS misyukin, " & _
         " tbl_syunou_nyuin.rmsagaku, tbl_syunou_nyuin.rmsagaku_tax_sai,tbl_syunou_nyuin.syuskj_ryoyohi, " & _
         "tbl_syunou_nyuin.syuskj_ftn,tbl_syunou_nyuin.ryoyohi_life,tbl_hkncombi.syu_tanseidoname || tbl_hkncombi.koh1_tanseidoname AS HokenName" & _
 " FROM (((tbl_syunou_main LEFT JOIN tbl_syunou_nyuin ON (tbl_syunou_main.hospnum = tbl_syunou_nyuin.hospnum) AND (tbl_syunou_main." & _
