@@ -1,0 +1,18 @@
+Public Class StartTests
+
+    <Fact>
+    Public Sub Start_ShowsTrialThenMainWindowConnected()
+        UI.Run(Sub()
+                   System.IO.File.Delete(Get_IniFile())
+                   Dim objMain As frmMain = Main_Window()
+
+                   Assert.EndsWith(" - 試用中", objMain.Text)
+                   Assert.Equal(0, intUserComplet)
+                   Assert.Equal(New Date(Date.Today.Year, Date.Today.Month, 1), objMain.txtSDay1.Value)
+                   Assert.Equal(New Date(Date.Today.Year, Date.Today.Month, Date.DaysInMonth(Date.Today.Year, Date.Today.Month)), objMain.txtSDay2.Value)
+                   Assert.Equal(ConnectionState.Open, NpgsqlConn.State)
+                   Assert.Equal("U3", strUserZipCell)
+               End Sub)
+    End Sub
+
+End Class
