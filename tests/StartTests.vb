@@ -3,13 +3,17 @@ Public Class StartTests
     <Fact>
     Public Sub Start_ShowsTrialThenMainWindowConnected()
         UI.Run(Sub()
+                   Main_Window().Close()
                    System.IO.File.Delete(Get_IniFile())
                    Dim objMain As frmMain = Main_Window()
+                   strORCAPort = ""
+                   Get_Sys_ORCA2()
 
                    Assert.EndsWith(" - 試用中", objMain.Text)
                    Assert.Equal(0, intUserComplet)
                    Assert.Equal(New Date(Date.Today.Year, Date.Today.Month, 1), objMain.txtSDay1.Value)
                    Assert.Equal(New Date(Date.Today.Year, Date.Today.Month, Date.DaysInMonth(Date.Today.Year, Date.Today.Month)), objMain.txtSDay2.Value)
+                   Assert.Equal(ORCA_Port, strORCAPort)
                    Assert.Equal(ConnectionState.Open, NpgsqlConn.State)
                    Assert.Equal("U3", strUserZipCell)
                End Sub)

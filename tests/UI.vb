@@ -8,6 +8,7 @@ Module UI
 
     Private ReadOnly Steps As New System.Collections.Concurrent.BlockingCollection(Of Action)
     Private ReadOnly Worker As System.Threading.Thread = Start_Worker()
+    Private ReadOnly Answers As New List(Of Timer)
 
     Private Function Start_Worker() As System.Threading.Thread
         Dim objThread As New System.Threading.Thread(Sub()
@@ -30,6 +31,8 @@ Module UI
                       Catch ex As Exception
                           objError = ex
                       End Try
+                      Answers.ForEach(Sub(t) t.Dispose())
+                      Answers.Clear()
                       objDone.Set()
                   End Sub)
         If Not objDone.Wait(TimeSpan.FromSeconds(90)) Then Throw New TimeoutException("a window was left unanswered")
@@ -37,8 +40,8 @@ Module UI
     End Sub
 
     ''' <summary>
-    ''' Answers the next window titled strTitle, once it shows, with objAnswer; called on the
-    ''' window thread before the step that opens it.
+    ''' Answers the next window titled strTitle, once it shows during this step, with objAnswer;
+    ''' called on the window thread before the code that opens it.
     ''' </summary>
     Sub Answer(ByVal strTitle As String, ByVal objAnswer As Action(Of Form))
         Dim objTimer As New Timer With {.Interval = 100}
@@ -48,6 +51,7 @@ Module UI
                                       objTimer.Dispose()
                                       objAnswer(objForm)
                                   End Sub
+        Answers.Add(objTimer)
         objTimer.Start()
     End Sub
 
