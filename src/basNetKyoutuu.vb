@@ -216,7 +216,7 @@ Module basNetKyoutuu
 
             objReport.Option.ViewCaption = strViewCaption
             objReport.Option.ViewWindowState = FormWindowState.Maximized
-            objReport.Option.SaveName = strSheet & ".xls"
+            objReport.Option.SaveName = strSheet & "控え.xls"
             If intPreview = 0 Then
                 objReport.Out.PreView()
             Else

@@ -77,7 +77,7 @@ Partial Class frmKaniPass
         '
         'cmdRegister
         '
-        Me.cmdRegister.Location = New System.Drawing.Point(340, 15)
+        Me.cmdRegister.Location = New System.Drawing.Point(430, 15)
         Me.cmdRegister.Name = "cmdRegister"
         Me.cmdRegister.Size = New System.Drawing.Size(110, 40)
         Me.cmdRegister.TabIndex = 5
@@ -86,7 +86,7 @@ Partial Class frmKaniPass
         '
         'cmdTrial
         '
-        Me.cmdTrial.Location = New System.Drawing.Point(340, 70)
+        Me.cmdTrial.Location = New System.Drawing.Point(430, 70)
         Me.cmdTrial.Name = "cmdTrial"
         Me.cmdTrial.Size = New System.Drawing.Size(110, 40)
         Me.cmdTrial.TabIndex = 6
@@ -95,7 +95,7 @@ Partial Class frmKaniPass
         '
         'cmdEnd
         '
-        Me.cmdEnd.Location = New System.Drawing.Point(340, 140)
+        Me.cmdEnd.Location = New System.Drawing.Point(430, 140)
         Me.cmdEnd.Name = "cmdEnd"
         Me.cmdEnd.Size = New System.Drawing.Size(110, 40)
         Me.cmdEnd.TabIndex = 7
@@ -106,7 +106,7 @@ Partial Class frmKaniPass
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(470, 200)
+        Me.ClientSize = New System.Drawing.Size(560, 200)
         Me.Controls.Add(Me.cmdEnd)
         Me.Controls.Add(Me.cmdTrial)
         Me.Controls.Add(Me.cmdRegister)

@@ -40,7 +40,7 @@ Public Class ReportTests
                    objMain.cmdItiran.PerformClick()
 
                    Assert.True(Close_Window(strViewCaption))
-                   Dim objBook As HSSFWorkbook = Book(Get_AppPath() & "/未収督促一覧.xls")
+                   Dim objBook As HSSFWorkbook = Book(Get_AppPath() & "/未収督促一覧控え.xls")
                    Assert.Equal(2, objBook.NumberOfSheets)
                    For intPage As Integer = 0 To 1
                        Assert.Equal(Convert_Date_Wareki(Date.Today, 1), Text(objBook, intPage, "H1"))
