@@ -61,6 +61,27 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub List_MissingTemplateShowsTheError()
+        Dim strTemplate As String = Get_AppPath() & "/未収督促一覧.XLS"
+        UI.Run(Sub()
+                   Dim objMain As frmMain = Search_All()
+                   Dim strShown As String = ""
+                   System.IO.File.Move(strTemplate, strTemplate & ".keep")
+                   Try
+                       Answer("エラー発生", Sub(f)
+                                           strShown = f.Text
+                                           f.Close()
+                                       End Sub)
+                       objMain.cmdItiran.PerformClick()
+                   Finally
+                       System.IO.File.Move(strTemplate & ".keep", strTemplate)
+                   End Try
+                   Assert.Equal("エラー発生", strShown)
+                   Assert.Equal("30,800", CStr(objMain.dgvData.Rows(0).Cells(7).FormattedValue))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Csv_SavesTheGridAsShiftJis()
         Dim strFile As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), Guid.NewGuid.ToString & ".csv")
         UI.Run(Sub()

@@ -19,4 +19,25 @@ Public Class StartTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Start_WithoutTheDatabaseShowsTheErrorAndOpens()
+        UI.Run(Sub()
+                   Dim strShown As String = ""
+                   Main_Window().Close()
+                   WritePrivateProfileString("ORCA", "Port", "1", Get_IniFile())
+                   Try
+                       Answer("エラー", Sub(f)
+                                         strShown = f.Text
+                                         f.Close()
+                                     End Sub)
+                       Assert.True(Main_Window().Visible)
+                       Assert.Equal("エラー", strShown)
+                       Assert.NotEqual(ConnectionState.Open, NpgsqlConn.State)
+                   Finally
+                       WritePrivateProfileString("ORCA", "Port", ORCA_Port, Get_IniFile())
+                       Main_Window().Close()
+                   End Try
+               End Sub)
+    End Sub
+
 End Class
