@@ -26,10 +26,20 @@ Module UI
         Dim objError As Exception = Nothing
         Dim objDone As New System.Threading.ManualResetEventSlim
         Steps.Add(Sub()
+                      ' A window that no answer closes is closed after a while, and fails the step.
+                      Dim objWatch As New Timer With {.Interval = 20000}
+                      AddHandler objWatch.Tick, Sub()
+                                                    For Each objForm As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList
+                                                        objError = If(objError, New TimeoutException("unanswered window: " & objForm.Text))
+                                                        objForm.Close()
+                                                    Next
+                                                End Sub
+                      Answers.Add(objWatch)
+                      objWatch.Start()
                       Try
                           objStep()
                       Catch ex As Exception
-                          objError = ex
+                          objError = If(objError, ex)
                       End Try
                       Answers.ForEach(Sub(t) t.Dispose())
                       Answers.Clear()
