@@ -82,17 +82,20 @@ Module UI
         If objMain.Visible Then Return objMain
 
         Answer("試用版", Sub(f) CType(f, frmKaniPass).cmdTrial.PerformClick())
-        Answer("初回起動", Sub(f) f.Close())
-        Answer("ORCA設定", Sub(f)
-                             With CType(f, frmORCASetting2_2)
-                                 .txtIPAddress.Text = "127.0.0.1"
-                                 .txtPort.Text = ORCA_Port
-                                 .txtDBName.Text = "orca"
-                                 .txtUser.Text = "orca"
-                                 .txtPassword.Text = "orca"
-                                 .cmdSave.PerformClick()
-                             End With
-                         End Sub)
+        Get_Sys_ORCA2()
+        If strORCAIPAddress.Length = 0 Then
+            Answer("初回起動", Sub(f) f.Close())
+            Answer("ORCA設定", Sub(f)
+                                 With CType(f, frmORCASetting2_2)
+                                     .txtIPAddress.Text = "127.0.0.1"
+                                     .txtPort.Text = ORCA_Port
+                                     .txtDBName.Text = "orca"
+                                     .txtUser.Text = "orca"
+                                     .txtPassword.Text = "orca"
+                                     .cmdSave.PerformClick()
+                                 End With
+                             End Sub)
+        End If
         objMain.Show()
         Return objMain
     End Function
