@@ -103,16 +103,16 @@ Public Class SettingsTests
         Dim strPdf As String = Get_AppPath() & "/manual.pdf"
         UI.Run(Sub()
                    Dim objMain As frmMain = Main_Window()
-                   Assert.False(objMain.mnuHelpManual.Enabled)
+                   Assert.True(objMain.mnuHelpManual.Enabled)
 
-                   System.IO.File.WriteAllText(strPdf, "%PDF-1.4")
+                   System.IO.File.Move(strPdf, strPdf & ".keep")
                    Try
                        objMain.cmdEnd.PerformClick()
                        Assert.True(objMain.IsDisposed)
                        objMain = Main_Window()
-                       Assert.True(objMain.mnuHelpManual.Enabled)
+                       Assert.False(objMain.mnuHelpManual.Enabled)
                    Finally
-                       System.IO.File.Delete(strPdf)
+                       System.IO.File.Move(strPdf & ".keep", strPdf)
                    End Try
 
                    objMain.mnuFileEnd.PerformClick()
