@@ -99,11 +99,30 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub ManualAndExit_MenuFollowsThePdfAndBothExitsClose()
+    Public Sub ManualAndExit_MenuOpensAndFollowsThePdfAndBothExitsClose()
         Dim strPdf As String = Get_AppPath() & "/manual.pdf"
         UI.Run(Sub()
                    Dim objMain As frmMain = Main_Window()
                    Assert.True(objMain.mnuHelpManual.Enabled)
+
+                   ' The menu hands the manual to the desktop's opener: here one on PATH that notes what it is given.
+                   Dim strOpener As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "opener")
+                   Dim strPath As String = Environment.GetEnvironmentVariable("PATH")
+                   System.IO.Directory.CreateDirectory(strOpener)
+                   System.IO.File.Delete(strOpener & "/opened")
+                   System.IO.File.WriteAllText(strOpener & "/xdg-open", "#!/bin/sh" & vbLf & "cd """ & strOpener & """ && echo ""$1"" > new && mv new opened" & vbLf)
+                   System.Diagnostics.Process.Start("chmod", "+x " & strOpener & "/xdg-open").WaitForExit()
+                   Environment.SetEnvironmentVariable("PATH", strOpener & ":" & strPath)
+                   Try
+                       objMain.mnuHelpManual.PerformClick()
+                       For i As Integer = 1 To 100
+                           If System.IO.File.Exists(strOpener & "/opened") Then Exit For
+                           System.Threading.Thread.Sleep(100)
+                       Next
+                   Finally
+                       Environment.SetEnvironmentVariable("PATH", strPath)
+                   End Try
+                   Assert.Equal(strPdf, System.IO.File.ReadAllText(strOpener & "/opened").Trim)
 
                    System.IO.File.Move(strPdf, strPdf & ".keep")
                    Try
