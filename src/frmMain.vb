@@ -241,7 +241,7 @@ Public Class frmMain
             NpgsqlConn.Open()
 
         Catch objError
-            If objError.Message.IndexOf("接続の確立に失敗") > 0 Then
+            If objError.Message.IndexOf("接続の確立に失敗") >= 0 Then
                 MessageBox.Show("ORCAに接続できません。", "ORCA接続エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 NpgsqlConnOpen = False
             Else
@@ -326,6 +326,7 @@ Public Class frmMain
 
             Next intLoop
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+            cmdSearch.Enabled = False
 
             With dgvData
                 .Visible = False
@@ -508,6 +509,7 @@ Public Class frmMain
         End Try
 
         System.Windows.Forms.Cursor.Current = Cursors.Default
+        cmdSearch.Enabled = True
 
         Return returnValue
 

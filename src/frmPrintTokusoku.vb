@@ -120,6 +120,7 @@ Public Class frmPrintTokusoku
                                 .Cell(strTokusokuGTCell).Value = intKingaku.ToString("#,##0")
                             End If
                             strTempPt = strPtnum
+                            .Page.Attr.Center = 1
                             .Page.End()
                             .Page.Begin(strWorkSheet, "1")
                             intSeikyu = 1
@@ -217,6 +218,7 @@ Public Class frmPrintTokusoku
                         If strTokusokuGTCell.Length > 0 Then
                             .Cell(strTokusokuGTCell).Value = intKingaku.ToString("#,##0")
                         End If
+                        .Page.Attr.Center = 1
                         .Page.End()
                         .Page.Begin(strWorkSheet, "1")
                         intPage = intPage + 1

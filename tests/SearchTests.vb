@@ -37,6 +37,22 @@ Public Class SearchTests
                    Search(objMain, objMain.optData1, objMain.optSort3, "1,500")
                    Assert.Equal({"30,200", "6,100", "3,000", "1,900", "1,800", "1,700", "1,600", "1,500"}, Column(objMain, 14))
                    Assert.Equal("検索結果  8件", objMain.GroupBox2.Text)
+
+                   ' 検索 clicked again while the rows load is not taken
+                   Dim strShown As String = ""
+                   Dim objClick As DataGridViewRowsAddedEventHandler = Nothing
+                   objClick = Sub()
+                                  RemoveHandler objMain.dgvData.RowsAdded, objClick
+                                  objMain.BeginInvoke(New Action(AddressOf objMain.cmdSearch.PerformClick))
+                              End Sub
+                   AddHandler objMain.dgvData.RowsAdded, objClick
+                   Answer("エラー発生", Sub(f)
+                                       strShown = f.Text
+                                       f.Close()
+                                   End Sub)
+                   Search(objMain, objMain.optData3, objMain.optSort1, "")
+                   Assert.Equal("", strShown)
+                   Assert.Equal({"00002", "00004"}, Column(objMain, 0))
                End Sub)
     End Sub
 
