@@ -21,9 +21,9 @@ Module basORCA_Misyu_Tokusoku
 
     Public strUserNameCell As String
     Public strUserTelCell As String
-    Public strUserBankcell As String
+    Public strUserBankCell As String
     Public strUserKozaNumberCell As String
-    Public strUserKozanameCell As String
+    Public strUserKozaNameCell As String
 
     ''' <summary>
     ''' Template cell addresses for the patient's part of the letter, also filled with defaults by
@@ -61,82 +61,82 @@ Module basORCA_Misyu_Tokusoku
         ' anything longer comes back cut short. Each call overwrites the previous contents.
         ret.Capacity = 256
         Dim intRet As Integer
-        Dim strIniFilr As String = Application.StartupPath
+        Dim strIniFile As String = Application.StartupPath
         ' StartupPath can already end in a backslash, such as at a drive root. This check stops a
         ' doubled separator from appearing in the file name.
-        If strIniFilr.EndsWith("\") = False Then strIniFilr = strIniFilr + "\"
-        strIniFilr = strIniFilr + Get_AppExeName2() + ".ini"
+        If strIniFile.EndsWith("\") = False Then strIniFile = strIniFile + "\"
+        strIniFile = strIniFile + Get_AppExeName2() + ".ini"
 
         ' Sender details default to empty. Their cell keys default to fixed addresses in the
         ' letter template. This default is used only when the key is missing from the file.
-        intRet = GetPrivateProfileString("Option", "UserZip", "", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "UserZip", "", ret, ret.Capacity, strIniFile)
         strUserZip = ret.ToString
 
-        intRet = GetPrivateProfileString("Option", "UserZipCell", "U3", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "UserZipCell", "U3", ret, ret.Capacity, strIniFile)
         strUserZipCell = ret.ToString
 
-        intRet = GetPrivateProfileString("Option", "UserAddress1", "", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "UserAddress1", "", ret, ret.Capacity, strIniFile)
         strUserAddress1 = ret.ToString
-        intRet = GetPrivateProfileString("Option", "UserAddress1Cell", "U4", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "UserAddress1Cell", "U4", ret, ret.Capacity, strIniFile)
         strUserAddress1Cell = ret.ToString
 
-        intRet = GetPrivateProfileString("Option", "UserAddress2", "", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "UserAddress2", "", ret, ret.Capacity, strIniFile)
         strUserAddress2 = ret.ToString
-        intRet = GetPrivateProfileString("Option", "UserAddress2Cell", "U5", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "UserAddress2Cell", "U5", ret, ret.Capacity, strIniFile)
         strUserAddress2Cell = ret.ToString
 
-        intRet = GetPrivateProfileString("Option", "UserName", "", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "UserName", "", ret, ret.Capacity, strIniFile)
         strUserName = ret.ToString
-        intRet = GetPrivateProfileString("Option", "UserNameCell", "U6", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "UserNameCell", "U6", ret, ret.Capacity, strIniFile)
         strUserNameCell = ret.ToString
 
-        intRet = GetPrivateProfileString("Option", "UserTel", "", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "UserTel", "", ret, ret.Capacity, strIniFile)
         strUserTel = ret.ToString
-        intRet = GetPrivateProfileString("Option", "UserTelCell", "U8", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "UserTelCell", "U8", ret, ret.Capacity, strIniFile)
         strUserTelCell = ret.ToString
 
-        intRet = GetPrivateProfileString("Option", "UserBank", "", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "UserBank", "", ret, ret.Capacity, strIniFile)
         strUserBank = ret.ToString
-        intRet = GetPrivateProfileString("Option", "UserBankCell", "D58", ret, ret.Capacity, strIniFilr)
-        strUserBankcell = ret.ToString
+        intRet = GetPrivateProfileString("Option", "UserBankCell", "D58", ret, ret.Capacity, strIniFile)
+        strUserBankCell = ret.ToString
 
-        intRet = GetPrivateProfileString("Option", "UserKozaNumber", "", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "UserKozaNumber", "", ret, ret.Capacity, strIniFile)
         strUserKozaNumber = ret.ToString
-        intRet = GetPrivateProfileString("Option", "UserKozaNumberCell", "Q58", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "UserKozaNumberCell", "Q58", ret, ret.Capacity, strIniFile)
         strUserKozaNumberCell = ret.ToString
 
-        intRet = GetPrivateProfileString("Option", "UserKozaName", "", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "UserKozaName", "", ret, ret.Capacity, strIniFile)
         strUserKozaName = ret.ToString
-        intRet = GetPrivateProfileString("Option", "UserKozaNameCell", "Z58", ret, ret.Capacity, strIniFilr)
-        strUserKozanameCell = ret.ToString
+        intRet = GetPrivateProfileString("Option", "UserKozaNameCell", "Z58", ret, ret.Capacity, strIniFile)
+        strUserKozaNameCell = ret.ToString
 
-        intRet = GetPrivateProfileString("Option", "TokusokuPZipCell", "C2", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "TokusokuPZipCell", "C2", ret, ret.Capacity, strIniFile)
         strTokusokuPZipCell = ret.ToString
-        intRet = GetPrivateProfileString("Option", "TokusokuPAddCell", "C4", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "TokusokuPAddCell", "C4", ret, ret.Capacity, strIniFile)
         strTokusokuPAddCell = ret.ToString
-        intRet = GetPrivateProfileString("Option", "TokusokuPNameCell", "C6", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "TokusokuPNameCell", "C6", ret, ret.Capacity, strIniFile)
         strTokusokuPNameCell = ret.ToString
 
-        intRet = GetPrivateProfileString("Option", "TokusokuPRangaiCell", "AB1", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "TokusokuPRangaiCell", "AB1", ret, ret.Capacity, strIniFile)
         strTokusokuPRangaiCell = ret.ToString
 
-        intRet = GetPrivateProfileString("Option", "TokusokuPPrintCell", "AA2", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "TokusokuPPrintCell", "AA2", ret, ret.Capacity, strIniFile)
         strTokusokuPPrintCell = ret.ToString
 
-        intRet = GetPrivateProfileString("Option", "TokusokuGenzaiCell", "Y19", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "TokusokuGenzaiCell", "Y19", ret, ret.Capacity, strIniFile)
         strTokusokuGenzaiCell = ret.ToString
-        intRet = GetPrivateProfileString("Option", "TokusokuKijituCell", "K22", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "TokusokuKijituCell", "K22", ret, ret.Capacity, strIniFile)
         strTokusokuKijituCell = ret.ToString
 
         ' For these cells the INI default is empty and the real default is set after the loop.
         ' That means a key that is present but blank also falls back to a default cell. For the
         ' single cells above, a blank key stays blank.
         For i = 1 To 7
-            intRet = GetPrivateProfileString("Option", "TokusokuSeikyuCell" + i.ToString, "", ret, ret.Capacity, strIniFilr)
+            intRet = GetPrivateProfileString("Option", "TokusokuSeikyuCell" + i.ToString, "", ret, ret.Capacity, strIniFile)
             strTokusokuSeikyuCell(i) = ret.ToString
-            intRet = GetPrivateProfileString("Option", "TokusokuGainyuCell" + i.ToString, "", ret, ret.Capacity, strIniFilr)
+            intRet = GetPrivateProfileString("Option", "TokusokuGainyuCell" + i.ToString, "", ret, ret.Capacity, strIniFile)
             strTokusokuGainyuCell(i) = ret.ToString
-            intRet = GetPrivateProfileString("Option", "TokusokuKingakuCell" + i.ToString, "", ret, ret.Capacity, strIniFilr)
+            intRet = GetPrivateProfileString("Option", "TokusokuKingakuCell" + i.ToString, "", ret, ret.Capacity, strIniFile)
             strTokusokuKingakuCell(i) = ret.ToString
         Next i
         ' Default rows run 36, 38, … 48, two rows per line item, so row = 34 + 2 × i. For example,
@@ -166,7 +166,7 @@ Module basORCA_Misyu_Tokusoku
         If strTokusokuKingakuCell(6).Length = 0 Then strTokusokuKingakuCell(6) = "AB46"
         If strTokusokuKingakuCell(7).Length = 0 Then strTokusokuKingakuCell(7) = "AB48"
 
-        intRet = GetPrivateProfileString("Option", "TokusokuGTCell", "AB50", ret, ret.Capacity, strIniFilr)
+        intRet = GetPrivateProfileString("Option", "TokusokuGTCell", "AB50", ret, ret.Capacity, strIniFile)
         strTokusokuGTCell = ret.ToString
 
         Return 0
@@ -180,58 +180,56 @@ Module basORCA_Misyu_Tokusoku
     ''' </summary>
     Function Put_Sys() As Integer
         Dim i As Integer
-        Dim ret As New System.Text.StringBuilder()
         Dim intRet As Integer
-        ret.Capacity = 256
         ' The path must be built exactly as in Get_Sys, or settings saved here would not be found
         ' on the next load.
-        Dim strIniFilr As String = Application.StartupPath
-        If strIniFilr.EndsWith("\") = False Then strIniFilr = strIniFilr + "\"
-        strIniFilr = strIniFilr + Get_AppExeName2() + ".ini"
+        Dim strIniFile As String = Application.StartupPath
+        If strIniFile.EndsWith("\") = False Then strIniFile = strIniFile + "\"
+        strIniFile = strIniFile + Get_AppExeName2() + ".ini"
 
         ' Values are written as they are. A field never loaded by Get_Sys is still Nothing, and
         ' that is passed to the API as a null string, which removes the key instead of writing it.
-        intRet = WritePrivateProfileString("Option", "UserZip", strUserZip, strIniFilr)
-        intRet = WritePrivateProfileString("Option", "UserZipCell", strUserZipCell, strIniFilr)
+        intRet = WritePrivateProfileString("Option", "UserZip", strUserZip, strIniFile)
+        intRet = WritePrivateProfileString("Option", "UserZipCell", strUserZipCell, strIniFile)
 
-        intRet = WritePrivateProfileString("Option", "UserAddress1", strUserAddress1, strIniFilr)
-        intRet = WritePrivateProfileString("Option", "UserAddress1Cell", strUserAddress1Cell, strIniFilr)
-        intRet = WritePrivateProfileString("Option", "UserAddress2", strUserAddress2, strIniFilr)
-        intRet = WritePrivateProfileString("Option", "UserAddress2Cell", strUserAddress2Cell, strIniFilr)
+        intRet = WritePrivateProfileString("Option", "UserAddress1", strUserAddress1, strIniFile)
+        intRet = WritePrivateProfileString("Option", "UserAddress1Cell", strUserAddress1Cell, strIniFile)
+        intRet = WritePrivateProfileString("Option", "UserAddress2", strUserAddress2, strIniFile)
+        intRet = WritePrivateProfileString("Option", "UserAddress2Cell", strUserAddress2Cell, strIniFile)
 
-        intRet = WritePrivateProfileString("Option", "UserName", strUserName, strIniFilr)
-        intRet = WritePrivateProfileString("Option", "UserNameCell", strUserNameCell, strIniFilr)
+        intRet = WritePrivateProfileString("Option", "UserName", strUserName, strIniFile)
+        intRet = WritePrivateProfileString("Option", "UserNameCell", strUserNameCell, strIniFile)
 
-        intRet = WritePrivateProfileString("Option", "UserTel", strUserTel, strIniFilr)
-        intRet = WritePrivateProfileString("Option", "UserTelCell", strUserTelCell, strIniFilr)
+        intRet = WritePrivateProfileString("Option", "UserTel", strUserTel, strIniFile)
+        intRet = WritePrivateProfileString("Option", "UserTelCell", strUserTelCell, strIniFile)
 
-        intRet = WritePrivateProfileString("Option", "UserBank", strUserBank, strIniFilr)
-        intRet = WritePrivateProfileString("Option", "UserBankCell", strUserBankcell, strIniFilr)
+        intRet = WritePrivateProfileString("Option", "UserBank", strUserBank, strIniFile)
+        intRet = WritePrivateProfileString("Option", "UserBankCell", strUserBankCell, strIniFile)
 
-        intRet = WritePrivateProfileString("Option", "UserKozaNumber", strUserKozaNumber, strIniFilr)
-        intRet = WritePrivateProfileString("Option", "UserKozaNumberCell", strUserKozaNumberCell, strIniFilr)
+        intRet = WritePrivateProfileString("Option", "UserKozaNumber", strUserKozaNumber, strIniFile)
+        intRet = WritePrivateProfileString("Option", "UserKozaNumberCell", strUserKozaNumberCell, strIniFile)
 
-        intRet = WritePrivateProfileString("Option", "UserKozaName", strUserKozaName, strIniFilr)
-        intRet = WritePrivateProfileString("Option", "UserKozaNameCell", strUserKozanameCell, strIniFilr)
+        intRet = WritePrivateProfileString("Option", "UserKozaName", strUserKozaName, strIniFile)
+        intRet = WritePrivateProfileString("Option", "UserKozaNameCell", strUserKozaNameCell, strIniFile)
 
 
-        intRet = WritePrivateProfileString("Option", "TokusokuPZipCell", strTokusokuPZipCell, strIniFilr)
-        intRet = WritePrivateProfileString("Option", "TokusokuPAddCell", strTokusokuPAddCell, strIniFilr)
-        intRet = WritePrivateProfileString("Option", "TokusokuPNameCell", strTokusokuPNameCell, strIniFilr)
-        intRet = WritePrivateProfileString("Option", "TokusokuPRangaiCell", strTokusokuPRangaiCell, strIniFilr)
-        intRet = WritePrivateProfileString("Option", "TokusokuPPrintCell", strTokusokuPPrintCell, strIniFilr)
+        intRet = WritePrivateProfileString("Option", "TokusokuPZipCell", strTokusokuPZipCell, strIniFile)
+        intRet = WritePrivateProfileString("Option", "TokusokuPAddCell", strTokusokuPAddCell, strIniFile)
+        intRet = WritePrivateProfileString("Option", "TokusokuPNameCell", strTokusokuPNameCell, strIniFile)
+        intRet = WritePrivateProfileString("Option", "TokusokuPRangaiCell", strTokusokuPRangaiCell, strIniFile)
+        intRet = WritePrivateProfileString("Option", "TokusokuPPrintCell", strTokusokuPPrintCell, strIniFile)
 
-        intRet = WritePrivateProfileString("Option", "TokusokuGenzaiCell", strTokusokuGenzaiCell, strIniFilr)
-        intRet = WritePrivateProfileString("Option", "TokusokuKijituCell", strTokusokuKijituCell, strIniFilr)
+        intRet = WritePrivateProfileString("Option", "TokusokuGenzaiCell", strTokusokuGenzaiCell, strIniFile)
+        intRet = WritePrivateProfileString("Option", "TokusokuKijituCell", strTokusokuKijituCell, strIniFile)
 
         ' Only indexes 1 to 7 are saved, matching the read loop in Get_Sys.
         For i = 1 To 7
-            intRet = WritePrivateProfileString("Option", "TokusokuSeikyuCell" + i.ToString, strTokusokuSeikyuCell(i), strIniFilr)
-            intRet = WritePrivateProfileString("Option", "TokusokuGainyuCell" + i.ToString, strTokusokuGainyuCell(i), strIniFilr)
-            intRet = WritePrivateProfileString("Option", "TokusokuKingakuCell" + i.ToString, strTokusokuKingakuCell(i), strIniFilr)
+            intRet = WritePrivateProfileString("Option", "TokusokuSeikyuCell" + i.ToString, strTokusokuSeikyuCell(i), strIniFile)
+            intRet = WritePrivateProfileString("Option", "TokusokuGainyuCell" + i.ToString, strTokusokuGainyuCell(i), strIniFile)
+            intRet = WritePrivateProfileString("Option", "TokusokuKingakuCell" + i.ToString, strTokusokuKingakuCell(i), strIniFile)
         Next i
 
-        intRet = WritePrivateProfileString("Option", "TokusokuGTCell", strTokusokuGTCell, strIniFilr)
+        intRet = WritePrivateProfileString("Option", "TokusokuGTCell", strTokusokuGTCell, strIniFile)
 
         Return 0
     End Function

@@ -27,11 +27,11 @@ Public Class frmOption
         strUserTel = txtTel.Text
         strUserTelCell = txtTelCell.Text
         strUserBank = txtBank.Text
-        strUserBankcell = txtBankCell.Text
+        strUserBankCell = txtBankCell.Text
         strUserKozaNumber = txtKozaNumber.Text
         strUserKozaNumberCell = txtKozaNumberCell.Text
         strUserKozaName = txtKozaName.Text
-        strUserKozanameCell = txtKozaNameCell.Text
+        strUserKozaNameCell = txtKozaNameCell.Text
 
         strTokusokuPZipCell = txtCellPZip.Text
         strTokusokuPAddCell = txtCellPAdd.Text
@@ -68,10 +68,10 @@ Public Class frmOption
         strTokusokuKingakuCell(7) = txtKingaku7.Text
         strTokusokuGTCell = txtCellGT.Text
 
-        Dim msgsage As Integer
+        Dim intReturn As Integer
         ' Put_Sys runs only after every shared field above has been assigned, so it saves exactly
         ' what the form shows; the form then closes whatever it returns.
-        msgsage = Put_Sys()
+        intReturn = Put_Sys()
         Me.Close()
     End Sub
 
@@ -95,11 +95,11 @@ Public Class frmOption
         txtTel.Text = strUserTel
         txtTelCell.Text = strUserTelCell
         txtBank.Text = strUserBank
-        txtBankCell.Text = strUserBankcell
+        txtBankCell.Text = strUserBankCell
         txtKozaNumber.Text = strUserKozaNumber
         txtKozaNumberCell.Text = strUserKozaNumberCell
         txtKozaName.Text = strUserKozaName
-        txtKozaNameCell.Text = strUserKozanameCell
+        txtKozaNameCell.Text = strUserKozaNameCell
 
         txtCellPZip.Text = strTokusokuPZipCell
         txtCellPAdd.Text = strTokusokuPAddCell
