@@ -40,24 +40,20 @@ Public Class frmPrintTokusoku
 
 
     ''' <summary>
-    ''' Builds every letter on the template, then previews when intWFlag is 1 and otherwise prints
+    ''' Builds every letter on the template, then previews when intPreview is 1 and otherwise prints
     ''' to strPrinterName2. Returns 0 on success and -1 after showing the error. Output happens only
     ''' after the loop, so an exception while filling pages previews or prints nothing.
     ''' </summary>
-    Private Function Print_Tokusoku(ByVal intWFlag As Integer) As Integer
+    Private Function Print_Tokusoku(ByVal intPreview As Integer) As Integer
 
         Dim blnRet As Boolean
         Dim intRet As Integer = 0
         Dim intDataRowCount As Integer
-        Dim intCSVCount As Integer
-        Dim i As Integer
-        Dim intWPage As Integer
+        Dim intRow As Integer
         Dim intSeikyu As Integer = 1
         Dim strPtnum As String
         Dim strSyubetu As String
-        Dim strKanannum As String
-        Dim strGainyu As String
-        Dim strShinryouDate As String
+        Dim strKingaku As String
         Dim intKingaku As Integer = 0
         Dim intGK As Integer
         Dim intPage As Integer = 0
@@ -65,8 +61,6 @@ Public Class frmPrintTokusoku
 
         Dim strTempPt As String = ""
         Dim strSeikyuDate As String
-        Dim strHolder As String
-        Dim strKingaku As String
         Dim strSeikyuDateList As String
         Dim strtemp() As String
 
@@ -91,18 +85,18 @@ Public Class frmPrintTokusoku
                 .Start.File()
                 .Page.Begin(strWorkSheet, "1")
                 intWPrintFlag = 1
-                For intCSVCount = 0 To intDataRowCount - 1
-                    strPtnum = frmMain.dgvData.Rows(intCSVCount).Cells(0).Value
-                    strSeikyuDate = frmMain.dgvData.Rows(intCSVCount).Cells(4).Value
-                    strSyubetu = frmMain.dgvData.Rows(intCSVCount).Cells(5).Value
-                    strGainyu = frmMain.dgvData.Rows(intCSVCount).Cells(14).Value
+                For intRow = 0 To intDataRowCount - 1
+                    strPtnum = frmMain.dgvData.Rows(intRow).Cells(0).Value
+                    strSeikyuDate = frmMain.dgvData.Rows(intRow).Cells(4).Value
+                    strSyubetu = frmMain.dgvData.Rows(intRow).Cells(5).Value
+                    strKingaku = frmMain.dgvData.Rows(intRow).Cells(14).Value
                     strSeikyuDateList = ""
 
                     ' A blank range column leaves strSeikyuDateList empty, so a line that is not
                     ' outpatient shows no date. A filled one must hold two dates around "～".
                     ' Otherwise CDate or the index throws, and the whole run ends in the Catch.
-                    If frmMain.dgvData.Rows(intCSVCount).Cells(15).Value.ToString.Trim.Length > 0 Then
-                        strtemp = frmMain.dgvData.Rows(intCSVCount).Cells(15).Value.ToString.Split("～"c)
+                    If frmMain.dgvData.Rows(intRow).Cells(15).Value.ToString.Trim.Length > 0 Then
+                        strtemp = frmMain.dgvData.Rows(intRow).Cells(15).Value.ToString.Split("～"c)
                         strSeikyuDateList = basNetKyoutuu.Convert_Date_Wareki(CDate(strtemp(0)), 6) + "～" + Convert_Date_Wareki(CDate(strtemp(1)), 6)
                     End If
 
@@ -154,14 +148,14 @@ Public Class frmPrintTokusoku
                         If strUserTelCell.Length > 0 Then
                             .Cell(strUserTelCell).Value = strUserTel
                         End If
-                        If strUserBankcell.Length > 0 Then
-                            .Cell(strUserBankcell).Value = strUserBank
+                        If strUserBankCell.Length > 0 Then
+                            .Cell(strUserBankCell).Value = strUserBank
                         End If
                         If strUserKozaNumberCell.Length > 0 Then
                             .Cell(strUserKozaNumberCell).Value = strUserKozaNumber
                         End If
-                        If strUserKozanameCell.Length > 0 Then
-                            .Cell(strUserKozanameCell).Value = strUserKozaName
+                        If strUserKozaNameCell.Length > 0 Then
+                            .Cell(strUserKozaNameCell).Value = strUserKozaName
                         End If
 
                         If strTokusokuPZipCell.Length > 0 Then
@@ -208,8 +202,8 @@ Public Class frmPrintTokusoku
                             ' An amount that is not numeric leaves its cell blank and stays out of
                             ' the total. An amount is also left out of the total when its line has
                             ' no amount cell address.
-                            If Is_Numeric(strGainyu) = True Then
-                                intGK = Integer.Parse(strGainyu)
+                            If Is_Numeric(strKingaku) = True Then
+                                intGK = Integer.Parse(strKingaku)
                                 .Cell(strTokusokuKingakuCell(intSeikyu)).Value = intGK.ToString("#,##0")
                                 intKingaku = intKingaku + intGK
                             End If
@@ -238,14 +232,14 @@ Public Class frmPrintTokusoku
                         If strUserTelCell.Length > 0 Then
                             .Cell(strUserTelCell).Value = strUserTel
                         End If
-                        If strUserBankcell.Length > 0 Then
-                            .Cell(strUserBankcell).Value = strUserBank
+                        If strUserBankCell.Length > 0 Then
+                            .Cell(strUserBankCell).Value = strUserBank
                         End If
                         If strUserKozaNumberCell.Length > 0 Then
                             .Cell(strUserKozaNumberCell).Value = strUserKozaNumber
                         End If
-                        If strUserKozanameCell.Length > 0 Then
-                            .Cell(strUserKozanameCell).Value = strUserKozaName
+                        If strUserKozaNameCell.Length > 0 Then
+                            .Cell(strUserKozaNameCell).Value = strUserKozaName
                         End If
 
                         If strTokusokuPZipCell.Length > 0 Then
@@ -288,8 +282,8 @@ Public Class frmPrintTokusoku
                             .Cell(strTokusokuGainyuCell(intSeikyu)).Value = strSyubetu
                         End If
                         If strTokusokuKingakuCell(intSeikyu).Length > 0 Then
-                            If Is_Numeric(strGainyu) = True Then
-                                intGK = Integer.Parse(strGainyu)
+                            If Is_Numeric(strKingaku) = True Then
+                                intGK = Integer.Parse(strKingaku)
                                 .Cell(strTokusokuKingakuCell(intSeikyu)).Value = intGK.ToString("#,##0")
                                 intKingaku = intKingaku + intGK
                             End If
@@ -310,7 +304,7 @@ Public Class frmPrintTokusoku
                 .Option.SaveName = strWorkSheet + "控え.xls"
                 .Option.ViewZoom = xlViewZoom.ctrlViewDefault
 
-                If intWFlag = 1 Then
+                If intPreview = 1 Then
                     .Out.PreView()
                 Else
                     blnRet = .Option.SetPrinter(False, strPrinterName2)
