@@ -12,7 +12,7 @@ Module basNetKyoutuu
     Public strMemberHP As String
     ''' <summary>-1 may not run, 0 runs as a trial, 1 runs as registered.</summary>
     Public intUserComplet As Integer = -1
-    Public intDedbugMode As Integer = 0
+    Public intDebugMode As Integer = 0
     Public strStartUpCommand As String = ""
 
     ' 印刷

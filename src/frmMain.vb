@@ -15,11 +15,10 @@ Public Class frmMain
 
         If dgvData.Rows.Count = 0 Then Exit Sub
 
-        Dim intLineCount As Integer
         Dim strWrite() As String
         Dim intLineStart As Integer = 1
         ReDim strWrite(10)
-        Dim strWFile(16) As String
+        Dim strTotal(16) As String
 
         Dim intReturn As Integer
         Dim intLoop As Integer
@@ -40,21 +39,21 @@ Public Class frmMain
 
         Next intLoop
 
-        strWFile(1) = ""
-        strWFile(2) = ""
-        strWFile(3) = "　<<合計>>"
-        strWFile(4) = ""
-        strWFile(5) = intWGT(1).ToString("#,0") & "件"
-        strWFile(6) = ""
-        strWFile(7) = intWGT(2).ToString("#,0")
-        strWFile(8) = intWGT(3).ToString("#,0")
-        strWFile(9) = intWGT(4).ToString("#,0")
-        strWFile(10) = ""
+        strTotal(1) = ""
+        strTotal(2) = ""
+        strTotal(3) = "　<<合計>>"
+        strTotal(4) = ""
+        strTotal(5) = intWGT(1).ToString("#,0") & "件"
+        strTotal(6) = ""
+        strTotal(7) = intWGT(2).ToString("#,0")
+        strTotal(8) = intWGT(3).ToString("#,0")
+        strTotal(9) = intWGT(4).ToString("#,0")
+        strTotal(10) = ""
 
 
         intReturn = DGV2EXCEL2(XlsReportCtrl1,
                                     Me.dgvData, Get_AppPath2() & "\未収督促一覧.XLS", "未収督促一覧", 5, 40,
-                                    strWrite, 2, "H2", strWFile, 10, intLineStart)
+                                    strWrite, 2, "H2", strTotal, 10, intLineStart)
 
         For intLoop = 7 To 14
 
@@ -68,7 +67,6 @@ Public Class frmMain
 
         If dgvData.Rows.Count = 0 Then Exit Sub
 
-        Dim intLoop As Integer
         Dim strSaveFileName As String
         Dim strFilter As String = "CSVファイル(*.csv)|*.csv|すべてのファイル(*.*)|*.*"
 
@@ -97,9 +95,7 @@ Public Class frmMain
         Dim strOrderBY As String = ""
         Dim strSDay1, strSDay2 As String
         Dim strSQL1 As String
-        Dim strSQL2() As String
         Dim strSQL3 As String
-        Dim strSQL4 As String
         Dim strWhere As String
         Dim intReturn As Integer
         Dim decMisyu As Decimal
@@ -132,9 +128,8 @@ Public Class frmMain
           ") INNER JOIN tbl_pthkninf ON (tbl_hkncombi.hknid = tbl_pthkninf.hknid) AND (tbl_hkncombi.ptid = tbl_pthkninf.ptid)"
 
 
-        strSQL2 = New String() {" Where denpjtikbn<>'3' AND createkbn<>'3'" & _
-                " AND case when tbl_syunou_main.nyugaikbn='1' then skyedymd else sryymd end Between '", strSDay1, "' And '", strSDay2, "'"}
-        strSQL3 = String.Concat(strSQL2)
+        strSQL3 = " Where denpjtikbn<>'3' AND createkbn<>'3'" & _
+                " AND case when tbl_syunou_main.nyugaikbn='1' then skyedymd else sryymd end Between '" & strSDay1 & "' And '" & strSDay2 & "'"
 
         If optData2.Checked = True Then
 
@@ -206,7 +201,7 @@ Public Class frmMain
             strTmpCommandLine = Get_CommandLine()
             If strTmpCommandLine.Length > 0 AndAlso strTmpCommandLine.IndexOf("Debug55") >= 0 Then
                 intUserComplet = 1
-                intDedbugMode = 1
+                intDebugMode = 1
                 strTmpCommandLine = strTmpCommandLine.Replace("Debug55", "").Trim
             End If
             strStartUpCommand = strTmpCommandLine
@@ -316,7 +311,6 @@ Public Class frmMain
         Dim intJihiMisyu As Integer = 0
 
         Dim strSex As String
-        Dim strSagaku As String = ""
 
         Try
 
@@ -367,47 +361,47 @@ Public Class frmMain
                         .Rows.Add()
 
 
-                        .Rows(intLineCount).Cells(0).Value = (NpgsqlDataRdr("ptnum")).ToString.Trim
-                        .Rows(intLineCount).Cells(1).Value = (NpgsqlDataRdr("name")).ToString.Trim
-                        .Rows(intLineCount).Cells(2).Value = (NpgsqlDataRdr("kananame")).ToString.Trim
+                        .Rows(intLineCount).Cells(0).Value = NpgsqlDataRdr("ptnum").ToString.Trim
+                        .Rows(intLineCount).Cells(1).Value = NpgsqlDataRdr("name").ToString.Trim
+                        .Rows(intLineCount).Cells(2).Value = NpgsqlDataRdr("kananame").ToString.Trim
 
                         strSex = "男"
 
-                        If (NpgsqlDataRdr("sex")).ToString = "2" Then
+                        If NpgsqlDataRdr("sex").ToString = "2" Then
                             strSex = "女"
                         End If
 
                         .Rows(intLineCount).Cells(3).Value = strSex    '性別
 
-                        If (NpgsqlDataRdr("nyugaikbn")).ToString = "1" Then
+                        If NpgsqlDataRdr("nyugaikbn").ToString = "1" Then
 
                             .Rows(intLineCount).Cells(5).Value = "入院"    '区分
-                            .Rows(intLineCount).Cells(4).Value = Convert_ORCADate_Wareki2((NpgsqlDataRdr("skyedymd")).ToString.Trim)    '発生年月日
-                            .Rows(intLineCount).Cells(15).Value = Convert_ORCADate_Wareki3((NpgsqlDataRdr("skystymd")).ToString.Trim, 3) & "～" & _
-                            Convert_ORCADate_Wareki3((NpgsqlDataRdr("skyedymd")).ToString.Trim, 3)     '診療期間
+                            .Rows(intLineCount).Cells(4).Value = Convert_ORCADate_Wareki2(NpgsqlDataRdr("skyedymd").ToString.Trim)    '発生年月日
+                            .Rows(intLineCount).Cells(15).Value = Convert_ORCADate_Wareki3(NpgsqlDataRdr("skystymd").ToString.Trim, 3) & "～" & _
+                            Convert_ORCADate_Wareki3(NpgsqlDataRdr("skyedymd").ToString.Trim, 3)     '診療期間
 
                         Else
                             .Rows(intLineCount).Cells(5).Value = "外来"
-                            .Rows(intLineCount).Cells(4).Value = Convert_ORCADate_Wareki2((NpgsqlDataRdr("sryymd")).ToString.Trim)
+                            .Rows(intLineCount).Cells(4).Value = Convert_ORCADate_Wareki2(NpgsqlDataRdr("sryymd").ToString.Trim)
                             .Rows(intLineCount).Cells(15).Value = ""
 
                         End If
 
-                        .Rows(intLineCount).Cells(6).Value = (NpgsqlDataRdr("hokenname")).ToString.Trim    '保険組み合わせ
+                        .Rows(intLineCount).Cells(6).Value = NpgsqlDataRdr("hokenname").ToString.Trim    '保険組み合わせ
                         intWGT(1) += 1
 
-                        intKingaku01 = CInt((NpgsqlDataRdr("hkntekmoney")))
+                        intKingaku01 = CInt(NpgsqlDataRdr("hkntekmoney"))
 
-                        If (NpgsqlDataRdr("hkntekkbn")).ToString.Trim = "1" Then
+                        If NpgsqlDataRdr("hkntekkbn").ToString.Trim = "1" Then
 
-                            intKingaku01 = CInt((NpgsqlDataRdr("koh_ftn")))
+                            intKingaku01 = CInt(NpgsqlDataRdr("koh_ftn"))
 
                         End If
 
                         intHokenMisyu = 0
 
-                        If (NpgsqlDataRdr("syuskj_ftn")).ToString.Trim.Length > 0 Then
-                            intHokenMisyu = CInt((NpgsqlDataRdr("syuskj_ftn")))
+                        If NpgsqlDataRdr("syuskj_ftn").ToString.Trim.Length > 0 Then
+                            intHokenMisyu = CInt(NpgsqlDataRdr("syuskj_ftn"))
                         End If
 
                         intHokenMisyu += intKingaku01
@@ -415,12 +409,12 @@ Public Class frmMain
                         .Rows(intLineCount).Cells(7).Value = intHokenMisyu
                         intWGT(2) += intHokenMisyu
 
-                        intKingaku02 = CInt((NpgsqlDataRdr("jihi_total_tax") + NpgsqlDataRdr("jihi_total")))    '診療日ごとの金額
+                        intKingaku02 = CInt(NpgsqlDataRdr("jihi_total_tax") + NpgsqlDataRdr("jihi_total"))    '診療日ごとの金額
 
                         intJihiMisyu = 0
 
-                        If (NpgsqlDataRdr("rmsagaku")).ToString.Trim.Length > 0 Then
-                            intJihiMisyu = CInt((NpgsqlDataRdr("rmsagaku")))
+                        If NpgsqlDataRdr("rmsagaku").ToString.Trim.Length > 0 Then
+                            intJihiMisyu = CInt(NpgsqlDataRdr("rmsagaku"))
                         End If
 
                         intJihiMisyu += intKingaku02
@@ -429,19 +423,19 @@ Public Class frmMain
                         intWGT(3) += intJihiMisyu
 
 
-                        intKingaku03 = CInt((NpgsqlDataRdr("skymoney_tax_sai")))
+                        intKingaku03 = CInt(NpgsqlDataRdr("skymoney_tax_sai"))
 
                         .Rows(intLineCount).Cells(9).Value = intKingaku03
 
                         intWGT(4) += intKingaku03
 
-                        intKingaku0 = CInt((NpgsqlDataRdr("skymoney")))
+                        intKingaku0 = CInt(NpgsqlDataRdr("skymoney"))
 
                         .Rows(intLineCount).Cells(10).Value = intKingaku0
                         intWGT(5) += intKingaku0
 
 
-                        intKingaku00 = CInt((NpgsqlDataRdr("nyukin_total")))
+                        intKingaku00 = CInt(NpgsqlDataRdr("nyukin_total"))
 
                         .Rows(intLineCount).Cells(11).Value = intKingaku00
                         intWGT(6) += intKingaku00
@@ -521,7 +515,7 @@ Public Class frmMain
 
         Dim intLoop As Integer
 
-        Dim intColumn As DataGridViewColumn
+        Dim objColumn As DataGridViewColumn
 
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
@@ -627,8 +621,8 @@ Public Class frmMain
 
             End With
 
-            For Each intColumn In dgvData.Columns
-                intColumn.SortMode = DataGridViewColumnSortMode.NotSortable
+            For Each objColumn In dgvData.Columns
+                objColumn.SortMode = DataGridViewColumnSortMode.NotSortable
             Next
 
             dgvData.SelectionMode = DataGridViewSelectionMode.FullRowSelect
