@@ -1,8 +1,9 @@
 #!/bin/sh
 # Stand-in for the ORCA receipt system's database server, which can't be had here. Starts a
 # PostgreSQL server of its own on 127.0.0.1 (port $ORCA_PORT, 54320 by default; its data in
-# $ORCA_PGDATA) unless one answers there, then creates the database orca afresh, with the user
-# orca and the password orca, from schema.sql and data.sql. Run it as root.
+# $ORCA_PGDATA) unless one answers there, first stopping one of its own that no longer answers,
+# then creates the database orca afresh, with the user orca and the password orca, from
+# schema.sql and data.sql. Run it as root.
 set -e
 PORT=${ORCA_PORT:-54320}
 DATA=${ORCA_PGDATA:-/tmp/orca-pgdata}
@@ -12,6 +13,10 @@ if ! "$BIN/pg_isready" -q -h 127.0.0.1 -p "$PORT"; then
     if [ ! -s "$DATA/PG_VERSION" ]; then
         mkdir -p "$DATA" && chown postgres "$DATA"
         su postgres -c "$BIN/initdb -D $DATA -U postgres -E UTF8 --locale=C --auth-local=trust --auth-host=scram-sha-256" >/dev/null
+    fi
+    PID=$(head -n 1 "$DATA/postmaster.pid" 2>/dev/null || true)
+    if [ -n "$PID" ] && grep -qs postgres "/proc/$PID/comm"; then
+        su postgres -c "$BIN/pg_ctl -D $DATA -m immediate -w stop" >/dev/null
     fi
     su postgres -c "$BIN/pg_ctl -D $DATA -l $DATA/log -w -o \"-p $PORT -k /tmp -c listen_addresses=127.0.0.1\" start" >/dev/null
 fi
